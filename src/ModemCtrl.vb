@@ -32,7 +32,11 @@ Public Class ModemCtrl
 
         Dim rsp As Integer
 
-        txtofrisp = _Port.ReadExisting
+        ' Mono's ReadExisting waits ReadTimeout for a byte and then throws, so only what has come
+        ' is read.
+        If _Port.BytesToRead > 0 Then
+            txtofrisp = _Port.ReadExisting
+        End If
 
         rsp = 1
         Return rsp
@@ -55,7 +59,7 @@ Public Class ModemCtrl
         Dim Rspstop As Boolean
         Dim rsp As Integer
         Dim sTemp As String
-        Dim TimeoutCheck As Single
+        Dim TimeoutCheck As Date
         Dim actual_Risp As Integer
 
         Rspstop = False
@@ -71,7 +75,7 @@ Public Class ModemCtrl
             Return rsp
         End If
 
-        TimeoutCheck = Microsoft.VisualBasic.DateAndTime.Timer + TimeoutRisp
+        TimeoutCheck = Date.UtcNow.AddSeconds(TimeoutRisp)
         Do
             ' Keeps the form responsive during the busy wait.
             Call My.Application.DoEvents() 'per permettere lo scarico dei Messaggi 
@@ -96,7 +100,7 @@ Public Class ModemCtrl
                 End If
             Next
 
-        Loop Until (TimeoutCheck < Microsoft.VisualBasic.DateAndTime.Timer Or Rspstop)
+        Loop Until (TimeoutCheck < Date.UtcNow Or Rspstop)
 
         If Rspstop = True Then
             rsp = actual_Risp
@@ -203,12 +207,12 @@ Public Class ModemCtrl
     ''' Waits r seconds while pumping messages, and does not return to the caller until then.
     ''' </summary>
     Public Sub U_Delay(ByVal r As Single)
-        Dim nowtime As Double
+        Dim nowtime As Date
 
-        nowtime = Microsoft.VisualBasic.DateAndTime.Timer + r
+        nowtime = Date.UtcNow.AddSeconds(r)
         Do
             Call My.Application.DoEvents()
-        Loop Until (Microsoft.VisualBasic.DateAndTime.Timer > nowtime)
+        Loop Until (Date.UtcNow > nowtime)
     End Sub
 
 

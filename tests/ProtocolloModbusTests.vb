@@ -43,6 +43,30 @@ Public Class ProtocolloModbusTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Runs code with Mono's csharp on the program, its clock started at 23:59:58 by faketime,
+    ''' and gives what it printed; nothing when it had not ended after 15 seconds.
+    ''' </summary>
+    Private Function BeforeMidnight(ByVal code As String) As String
+        Dim psi As New ProcessStartInfo("timeout", "15 faketime -f ""@2026-12-15 23:59:58"" csharp -r:" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsApplication1.exe") & " -e '" & code & "'")
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        Using child As Process = Process.Start(psi)
+            Dim printed As String = child.StandardOutput.ReadToEnd()
+            child.WaitForExit()
+            Return printed.Trim()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ModemWaitsEndAcrossMidnight()
+        Using bench As New Bench(12)
+            Assert.Equal("done", BeforeMidnight("new WindowsApplication1.ModemCtrl().U_Delay(4); print(""done"");"))
+            ' nothing answers on the line: the command times out
+            Assert.Equal("-1", BeforeMidnight("var p = new System.IO.Ports.SerialPort(""COM12""); p.Open(); var m = new WindowsApplication1.ModemCtrl(); var r = """"; m.Port = p; print(m.SendModemCmd(""AT"", new[] {""OK""}, 1, 4, ref r));"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ExceptionReplyGivesNakAndSilenceGivesError()
         Using bench As New Bench(10, "1:24.5:55.0", "2:20.0:50.0")
