@@ -52,7 +52,7 @@ Public Class ModemCtrl
                                  ByVal RispArray() As String, _
                                  ByVal nRisp As Integer, _
                                  ByVal TimeoutRisp As Single, _
-                                 ByVal Risp As String _
+                                 ByRef Risp As String _
                                  ) As Integer
 
 
@@ -118,7 +118,7 @@ Public Class ModemCtrl
     ''' Returns 0 for ERROR, 1 for OK and -1 on timeout. Since 0 is passed on, the wait is
     ''' always TimeOutModem seconds.
     ''' </summary>
-    Private Function SendOKOrError(ByVal txttosend As String, ByVal TimeoutRisp As Single, ByVal Risp As String) As Integer
+    Private Function SendOKOrError(ByVal txttosend As String, ByVal TimeoutRisp As Single, ByRef Risp As String) As Integer
 
         Dim risparray(2) As String
 
@@ -234,7 +234,7 @@ Public Class ModemCtrl
     ''' Returns 1 on success, -6, -5, -4 or -3 when reset, hang-up, ATZ or ATE0 fails, or
     ''' -(100+j) when Commands(j) fails, e.g. -100 for the first.
     ''' </summary>
-    Public Function InitModem(ByVal modemn As String) As Integer
+    Public Function InitModem(ByRef modemn As String) As Integer
 
         Dim Commands(numParModem_Cons) As String
         Dim n As Integer
@@ -344,15 +344,15 @@ Public Class ModemCtrl
         Risp(5) = "NO DIALTONE"
         Risp(6) = "NO ANSWER"
 
-        ' S7 sets how many seconds the modem waits for carrier. The same value bounds the wait
-        ' for the dial reply.
+        ' S7 sets how many seconds the modem waits for carrier. The wait for the dial reply is
+        ' TimeOutModem seconds longer, so that the modem's own code comes first.
         rsp = SendOKOrError("ATS7=" & TimeoutCall & vbCr, 0, "")
 
         If rsp < 1 Then
             Return -10
         End If
 
-        rsp = SendModemCmd("ATD" & Num_To_Call & vbCr, Risp, 7, TimeoutCall, "")
+        rsp = SendModemCmd("ATD" & Num_To_Call & vbCr, Risp, 7, TimeoutCall + TimeOutModem, "")
 
         If rsp = 1 Then
             CallModem = 1
