@@ -18,19 +18,12 @@ Public Class ModemCtrl
 
     Public Function TxSend(ByVal txttosend As String) As Integer
 
-        Dim rsp As Integer
-
         _Port.Write(txttosend)
 
-        rsp = 1
-
-        Return rsp
+        Return 1
     End Function
 
     Public Function RxGet(ByRef txtofrisp As String) As Integer
-
-
-        Dim rsp As Integer
 
         ' Mono's ReadExisting waits ReadTimeout for a byte and then throws, so only what has come
         ' is read.
@@ -38,8 +31,7 @@ Public Class ModemCtrl
             txtofrisp = _Port.ReadExisting
         End If
 
-        rsp = 1
-        Return rsp
+        Return 1
     End Function
 
 
