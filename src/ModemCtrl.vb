@@ -84,10 +84,10 @@ Public Class ModemCtrl
             Risp = Risp & sTemp
 
 'ESCE SE TROVA QUALCUNA DELLE RISPOSTE CERCATE 
-            For pippo = 0 To nRisp - 1
-                If InStr(1, Risp, RispArray(pippo)) > 0 Then
+            For i = 0 To nRisp - 1
+                If InStr(1, Risp, RispArray(i)) > 0 Then
                     Rspstop = True
-                    actual_Risp = pippo
+                    actual_Risp = i
                     Exit For
                 End If
             Next
@@ -199,12 +199,12 @@ Public Class ModemCtrl
     ''' Waits r seconds while pumping messages, and does not return to the caller until then.
     ''' </summary>
     Public Sub U_Delay(ByVal r As Single)
-        Dim nowtime As Date
+        Dim endtime As Date
 
-        nowtime = Date.UtcNow.AddSeconds(r)
+        endtime = Date.UtcNow.AddSeconds(r)
         Do
             Call My.Application.DoEvents()
-        Loop Until (Date.UtcNow > nowtime)
+        Loop Until (Date.UtcNow > endtime)
     End Sub
 
 
