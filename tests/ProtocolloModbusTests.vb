@@ -1,5 +1,5 @@
 ''' <summary>
-''' The dial-up job (8) and the rules that the form's jobs rest on, on the stand-in.
+''' The dial-up link and the rules that the window rests on, on the stand-in.
 ''' </summary>
 Public Class ProtocolloModbusTests
 

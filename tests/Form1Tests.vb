@@ -1,7 +1,7 @@
 ''' <summary>
-''' Jobs 1 to 7 through Form1 as the program shows it, on the sensor-line stand-in.
+''' What the window does, through Form1 as the program shows it, on the sensor-line stand-in.
 ''' </summary>
-Public Class FormJobsTests
+Public Class Form1Tests
 
     Private Function OpenForm(ByVal comN As Integer) As Form1
         Dim f As New Form1
