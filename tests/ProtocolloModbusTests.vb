@@ -17,7 +17,7 @@ Public Class ProtocolloModbusTests
             Dim rw(64) As Byte
             pm.SerialPort = "COM8"
             Assert.Equal(OrionBoardStatus.obsOk, pm.Connect(ProtocolloModbus.ConnectMode.cmModem, "5551234", 0))
-            Assert.True(bench.Printed("ATD5551234 -> CONNECT"))
+            Assert.True(Bench.Pump(Function() bench.Printed("ATD5551234 -> CONNECT")))
             Assert.Equal(OrionBoardStatus.obsOk, pm.ReadHoldingRegister(1, 0, 2, rw))
             Assert.Equal(New Byte() {1, 3, 4, 0, 245, 2, 38}, rw.Take(7).ToArray())
         End Using
